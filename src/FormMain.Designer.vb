@@ -170,7 +170,7 @@ Partial Class FormMain
         Me.TextID.Name = "TextID"
         Me.TextID.Size = New System.Drawing.Size(152, 19)
         Me.TextID.TabIndex = 6
-        Me.TextID.Text = "会員IDを入力して下さい。"
+        Me.TextID.Text = "会員IDを入力してください"
         '
         'TextPW
         '
@@ -178,7 +178,7 @@ Partial Class FormMain
         Me.TextPW.Name = "TextPW"
         Me.TextPW.Size = New System.Drawing.Size(152, 19)
         Me.TextPW.TabIndex = 7
-        Me.TextPW.Text = "会員パスワードを入力して下さい。"
+        Me.TextPW.Text = "会員パスワードを入力してください"
         '
         'FormMain
         '

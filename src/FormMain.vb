@@ -83,7 +83,10 @@ Public Class FormMain
     End Sub
     Private Sub Text_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextID.TextChanged, TextPW.TextChanged
         Dim T As TextBox = DirectCast(sender, TextBox)
-        T.Text = CommonStr.Banishies(T.Text, vbCr & "," & vbLf, ",")
+        ' Set only when something was taken out: Mono raises TextChanged again even for the same
+        ' empty text, which would recurse without end.
+        Dim S As String = CommonStr.Banishies(T.Text, vbCr & "," & vbLf, ",")
+        If S <> T.Text Then T.Text = S
     End Sub
     Private Sub WebMain_StatusTextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles WebMain.StatusTextChanged
         Me.SsLabelStatusText.Text = Me.WebMain.StatusText

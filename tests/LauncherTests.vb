@@ -108,7 +108,7 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
-    Public Sub Launch_WithAnEmptyBoxStartsNothingUnlessForced()
+    Public Sub Launch_UnforcedWithAnEmptyBoxStartsNothing()
         Dim F As FormMain = Open("ID=abc" & vbCrLf & "Chart=False" & vbCrLf)
         F.ButtonStop.PerformClick()
         F.TextPW.Text = ""

@@ -54,8 +54,7 @@ Public Class FormMain
         End If
     End Sub
     Private Sub TextID_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles TextID.GotFocus
-        Dim tb As TextBox = DirectCast(sender, TextBox)
-        With tb   'テキストの選択
+        With DirectCast(sender, TextBox)   'テキストの選択
             .SelectionStart = 0
             .SelectionLength = Len(.Text)
             If .Text = "会員IDを入力してください" Then
@@ -69,8 +68,7 @@ Public Class FormMain
         Me.TimerStart.Stop()
     End Sub
     Private Sub TextPW_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles TextPW.GotFocus
-        Dim tb As TextBox = DirectCast(sender, TextBox)
-        With tb   'テキストの選択
+        With DirectCast(sender, TextBox)   'テキストの選択
             .SelectionStart = 0
             .SelectionLength = Len(.Text)
             If .Text = "会員パスワードを入力してください" Then
